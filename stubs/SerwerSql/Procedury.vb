@@ -56,7 +56,7 @@ Public Class Procedury
     ''' <summary>Runs the procedure by name; any other name throws, which the server answers as a TDS error.</summary>
     Public Function Wykonaj(ByVal Nazwa As String, ByVal Parametry As Dictionary(Of String, Object)) As Wynik
         SyncLock Dane
-            Select Case Nazwa.Replace("[", "").Replace("]", "").ToLowerInvariant
+            Select Case Nazwa.ToLowerInvariant
                 Case "cdn.my_impdm_src"
                     Return Src(Liczba(Parametry, "@SP"), Liczba(Parametry, "@ZAK"), Liczba(Parametry, "@WEW"), Liczba(Parametry, "@RM"),
                                Liczba(Parametry, "@Rok"), Liczba(Parametry, "@Miesiac"), TryCast(Parametry("@Konto"), String), Liczba(Parametry, "@Import"))

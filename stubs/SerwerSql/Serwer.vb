@@ -26,7 +26,7 @@ Public Class SerwerTds
 
     ''' <summary>Listens on a Data Source of the form host,port (port 1433 when none is given).</summary>
     Public Sub Start(ByVal ZrodloDanych As String)
-        Dim Czesci As String() = ZrodloDanych.Replace("tcp:", "").Split(","c)
+        Dim Czesci As String() = ZrodloDanych.Split(","c)
         Nasluch = New TcpListener(IPAddress.Parse(Czesci(0).Trim), If(Czesci.Length > 1, Integer.Parse(Czesci(1).Trim), 1433))
         Nasluch.Start()
         Dim Watek As New Thread(AddressOf Przyjmuj) With {.IsBackground = True}
@@ -61,7 +61,6 @@ Public Class SerwerTds
                         Case &H12 : Wyslij(Strumien, PreLogin())
                         Case &H10 : Wyslij(Strumien, Login())
                         Case &H3 : Wyslij(Strumien, Rpc(Dane))
-                        Case &H6 : Wyslij(Strumien, Done(&HFD, &H20, 0, 0))
                         Case Else : Wyslij(Strumien, Blad("Serwer obsługuje tylko wywołania procedur składowanych."))
                     End Select
                     Dane = CzytajKomunikat(Strumien, Typ)
