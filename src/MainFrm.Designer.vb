@@ -23,7 +23,6 @@ Partial Class MainFrm
         Me.DsMain = New ImportDokMag.DsMain()
         Me.Tamy_ImpDM_Src = New ImportDokMag.DsMainTableAdapters.Tamy_ImpDM_Src()
         Me.Tamy_ImpDM_Dekr = New ImportDokMag.DsMainTableAdapters.Tamy_ImpDM_Dekr()
-        Me.bsKonta = New System.Windows.Forms.BindingSource(Me.components)
         Me.bsDokumenty = New System.Windows.Forms.BindingSource(Me.components)
         Me.lblRok = New System.Windows.Forms.Label()
         Me.nudRok = New System.Windows.Forms.NumericUpDown()
@@ -34,12 +33,12 @@ Partial Class MainFrm
         Me.chkWEW = New System.Windows.Forms.CheckBox()
         Me.chkRM = New System.Windows.Forms.CheckBox()
         Me.dgvKonta = New System.Windows.Forms.DataGridView()
+        Me.colKonto = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.btnPokaz = New System.Windows.Forms.Button()
         Me.btnImportuj = New System.Windows.Forms.Button()
         Me.dgvDokumenty = New System.Windows.Forms.DataGridView()
         Me.lstLog = New System.Windows.Forms.ListBox()
         CType(Me.DsMain, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.bsKonta, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.bsDokumenty, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudRok, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudMiesiac, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -59,11 +58,6 @@ Partial Class MainFrm
         'Tamy_ImpDM_Dekr
         '
         Me.Tamy_ImpDM_Dekr.ClearBeforeFill = True
-        '
-        'bsKonta
-        '
-        Me.bsKonta.DataMember = "Tbmy_ImpDM_Konta"
-        Me.bsKonta.DataSource = Me.DsMain
         '
         'bsDokumenty
         '
@@ -142,12 +136,16 @@ Partial Class MainFrm
         '
         'dgvKonta
         '
-        Me.dgvKonta.AutoGenerateColumns = True
-        Me.dgvKonta.DataSource = Me.bsKonta
+        Me.dgvKonta.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colKonto})
         Me.dgvKonta.Location = New System.Drawing.Point(300, 12)
         Me.dgvKonta.Name = "dgvKonta"
         Me.dgvKonta.Size = New System.Drawing.Size(220, 100)
         Me.dgvKonta.TabIndex = 6
+        '
+        'colKonto
+        '
+        Me.colKonto.HeaderText = "Konto"
+        Me.colKonto.Name = "colKonto"
         '
         'btnPokaz
         '
@@ -208,7 +206,6 @@ Partial Class MainFrm
         Me.Name = "MainFrm"
         Me.Text = "Import dok. magazynowych z Jastrzębia"
         CType(Me.DsMain, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.bsKonta, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bsDokumenty, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudRok, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudMiesiac, System.ComponentModel.ISupportInitialize).EndInit()
@@ -222,7 +219,6 @@ Partial Class MainFrm
     Friend WithEvents DsMain As ImportDokMag.DsMain
     Friend WithEvents Tamy_ImpDM_Src As ImportDokMag.DsMainTableAdapters.Tamy_ImpDM_Src
     Friend WithEvents Tamy_ImpDM_Dekr As ImportDokMag.DsMainTableAdapters.Tamy_ImpDM_Dekr
-    Friend WithEvents bsKonta As System.Windows.Forms.BindingSource
     Friend WithEvents bsDokumenty As System.Windows.Forms.BindingSource
     Friend WithEvents lblRok As System.Windows.Forms.Label
     Friend WithEvents nudRok As System.Windows.Forms.NumericUpDown
@@ -233,6 +229,7 @@ Partial Class MainFrm
     Friend WithEvents chkWEW As System.Windows.Forms.CheckBox
     Friend WithEvents chkRM As System.Windows.Forms.CheckBox
     Friend WithEvents dgvKonta As System.Windows.Forms.DataGridView
+    Friend WithEvents colKonto As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents btnPokaz As System.Windows.Forms.Button
     Friend WithEvents btnImportuj As System.Windows.Forms.Button
     Friend WithEvents dgvDokumenty As System.Windows.Forms.DataGridView

@@ -22,12 +22,10 @@ Public Class MainFrm
     ''' <summary>The accounts of the Konta grid joined with ",", Nothing when there are none.</summary>
     Private Function Konta() As String
         dgvKonta.EndEdit()
-        bsKonta.EndEdit()
         Dim lista As New List(Of String)
-        For Each wiersz As DsMain.Tbmy_ImpDM_KontaRow In DsMain.Tbmy_ImpDM_Konta
-            If wiersz.RowState <> DataRowState.Deleted AndAlso Not wiersz.IsKontoNull AndAlso wiersz.Konto.Trim <> "" Then
-                lista.Add(wiersz.Konto.Trim)
-            End If
+        For Each wiersz As DataGridViewRow In dgvKonta.Rows
+            Dim konto As String = Trim(CStr(wiersz.Cells(colKonto.Index).Value))
+            If konto <> "" Then lista.Add(konto)
         Next
         If lista.Count = 0 Then Return Nothing
         Return String.Join(",", lista)

@@ -76,8 +76,8 @@ Public Class DaneTests
         Okno.nudRok.Value = 2026
         Okno.nudMiesiac.Value = 11
         Okno.chkZAK.Checked = False
-        Okno.DsMain.Tbmy_ImpDM_Konta.AddTbmy_ImpDM_KontaRow("731")
-        Okno.DsMain.Tbmy_ImpDM_Konta.AddTbmy_ImpDM_KontaRow("330-05")
+        Okno.dgvKonta.Rows.Add("731")
+        Okno.dgvKonta.Rows.Add("330-05")
         Okno.btnPokaz.PerformClick()
         Assert.Equal({"WZ-101/11/26", "MM-8/11/26", "WZ-118/11/26"}, Okno.DsMain.Tbmy_ImpDM_Src.Select(Function(d) d.Dokument))
         Assert.Equal(3, Okno.dgvDokumenty.Rows.Count)
