@@ -87,10 +87,10 @@ Public Module FunkcjeXL
             Komunikat = "Nie rozpoznany błąd API XLLogin"
         End Try
 
-        ' Only result 0 stores the session number and marks the module as logged in. Every other
-        ' code, including the -200 from an exception, is logged with its message and counted as an
-        ' error.
-        If wynikXL = 0 Then         'Jeżeli logowanie powiodło się
+        ' Results 0 and 4, both returned on success, store the session number and mark the module as
+        ' logged in. Every other code, including the -200 from an exception, is logged with its
+        ' message and counted as an error.
+        If wynikXL = 0 Or wynikXL = 4 Then         'Jeżeli logowanie powiodło się
             Sesja = NrSesji
             Ilosc_Bledow = 0
             Zalogowany = True
@@ -336,11 +336,11 @@ Public Module FunkcjeXL
 
             Try
                 XLOpisBledu(KomunikatInfo)
+                Opis = "!------! UWAGA: " & KomunikatInfo.OpisBledu
             Catch
                 wynik_lokalny = -200
                 Opis = "Nie rozpoznany błąd API XLOpisBledu"
             End Try
-            Opis = "!------! UWAGA: " & KomunikatInfo.OpisBledu
             MainFrm.listuj(Opis)
             Ilosc_Bledow = Ilosc_Bledow + 1
             OpisBledu = Ilosc_Bledow
@@ -763,6 +763,9 @@ Public Module FunkcjeXL
 
             ElseIf wynikXL = 2 Then
                 Komunikat = "XLPobierzNumerDokumentu: podano nieobsługiwany GIDTyp"
+
+            ElseIf wynikXL <> -200 Then
+                Komunikat = "XLPobierzNumerDokumentu: nieokreślony błąd = " & wynikXL
             End If
             ' For -200 the message set in the Catch is the one logged.
             MainFrm.listuj(Komunikat)
