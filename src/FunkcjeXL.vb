@@ -47,7 +47,6 @@ Public Module FunkcjeXL
         Dim LoginInfo As New XLLoginInfo_20241
 
         Dim NrSesji As Integer
-        Dim i As Integer
 
 
         ' A second call while a session is open does not log in again. It clears the last result
@@ -183,8 +182,6 @@ Public Module FunkcjeXL
                 Try
                     XLLogoutEx(LogoutInfo, Sesja)
                 Catch ex As Exception
-                    Dim wyn As Integer
-                    wyn = -200
                     Komunikat = "Nie rozpoznany błąd API XLLogout"
                 End Try
             End If
@@ -203,7 +200,6 @@ Public Module FunkcjeXL
     ''' </summary>
     Public Sub UtworzNowyDok(ByVal DokNagInfo As XLDokumentNagInfo_20241)
         Dim i As Integer
-        Dim j As Integer
 
 
         ' Definicje zmiennych
