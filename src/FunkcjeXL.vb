@@ -731,7 +731,7 @@ Public Module FunkcjeXL
     ''' </summary>
     Public Function NumerDokumentu(ByVal GIDTyp As Integer, ByVal GIDFirma As Integer, ByVal GIDNumer As Integer, ByVal GIDLp As Integer) As String
         Dim NumerDokumentuInfo As New XLNumerDokumentuInfo_20241
-        Dim ErrStr As String
+        Dim Numer As String
 
         NumerDokumentuInfo.Wersja = Wersja
         NumerDokumentuInfo.GIDTyp = GIDTyp
@@ -746,10 +746,10 @@ Public Module FunkcjeXL
         End Try
 
         NumerDokumentu = ""
-        ErrStr = ""
+        Numer = ""
 
         If wynikXL = 0 Then
-            ErrStr = NumerDokumentuInfo.NumerDokumentu
+            Numer = NumerDokumentuInfo.NumerDokumentu
         Else
             If wynikXL = -1 Then
                 Komunikat = "XLPobierzNumerDokumentu: nieaktywna sesja API lub nieprawidłowy numer wersji"
@@ -766,7 +766,7 @@ Public Module FunkcjeXL
             ' For -200 the message set in the Catch is the one logged.
             MainFrm.listuj(Komunikat)
         End If
-        NumerDokumentu = RTrim(ErrStr)
+        NumerDokumentu = RTrim(Numer)
     End Function
 
     ''' <summary>
